@@ -68,7 +68,7 @@ Public Class frmMain
                 'Add a special node for the external relationship Uri 
                 Dim NodeName As String = ChildRelationship.TargetUri.OriginalString.Substring(ChildRelationship.TargetUri.OriginalString.LastIndexOf("\") + 1)
                 Dim NewNode As New TreeNode(NodeName, 2, 2)
-                Dim PartInfo As New NodeInfo(ChildRelationship.TargetUri.OriginalString, NodeTypeEnum.ExternalRelationship, ChildRelationship.TargetUri.OriginalString, ChildRelationship.RelationshipType)
+                Dim PartInfo As New NodeInfo(ChildRelationship.TargetUri.OriginalString, NodeTypeEnum.ExternalRelationship, part.Uri.OriginalString, ChildRelationship.RelationshipType)
                 NewNode.Tag = PartInfo 'Add the node info to the node's Tag property 
                 partNode.Nodes.Add(NewNode)
             End If
