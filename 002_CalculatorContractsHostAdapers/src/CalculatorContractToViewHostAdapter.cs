@@ -16,6 +16,9 @@ namespace CalculatorContractsHostAdapers {
 /// </summary>
 public partial class CalculatorContractToViewHostAdapter : CalculatorContractsHAV.Calculator
 {
+    private readonly ICalculatorContract _contract;
+    private readonly LifetimeTokenHandle _handle;
+
     /// <summary>
     /// The contract is stored unchanged, so GetSourceContract later returns the same instance
     /// rather than wrapping it again.
