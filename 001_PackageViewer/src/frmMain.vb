@@ -62,8 +62,14 @@ Public Class frmMain
                 Dim NewNode As New TreeNode(ChildRelationship.TargetUri.OriginalString, 1, 1)
                 Dim PartInfo As New NodeInfo(ChildPartUri.OriginalString, NodeTypeEnum.Part, part.Uri.OriginalString, ChildRelationship.RelationshipType, ChildPart.ContentType)
                 NewNode.Tag = PartInfo 'Add the node info to the node's Tag property 
-                PopulateChildPartNode(ChildPart, NewNode)
                 partNode.Nodes.Add(NewNode)
+                ' Relationships can form a cycle (a slide master and its layouts point at each
+                ' other), so a part that is already an ancestor of this node is not expanded again.
+                Dim Ancestor As TreeNode = partNode
+                Do While Ancestor IsNot Nothing AndAlso CType(Ancestor.Tag, NodeInfo).NodePath <> PartInfo.NodePath
+                    Ancestor = Ancestor.Parent
+                Loop
+                If Ancestor Is Nothing Then PopulateChildPartNode(ChildPart, NewNode)
             Else
                 'Add a special node for the external relationship Uri 
                 Dim NodeName As String = ChildRelationship.TargetUri.OriginalString.Substring(ChildRelationship.TargetUri.OriginalString.LastIndexOf("\") + 1)

@@ -10,8 +10,8 @@ Public Class frmMainTests
     Private Const DocumentXml As String = "<document>text</document>"
     Private ReadOnly PackagePath As String = Path.Combine(Path.GetTempPath(), "PackageViewerTests.docx")
 
-    ' /word/document.xml holds an internal relationship to /word/media/image1.png and an external
-    ' hyperlink; /docProps/core.xml is a second top part.
+    ' /word/document.xml holds an internal relationship to /word/media/image1.png, which points
+    ' back at it, and an external hyperlink; /docProps/core.xml is a second top part.
     Public Sub New()
         Using TestPackage As Package = Package.Open(PackagePath, FileMode.Create)
             Dim Document As PackagePart = TestPackage.CreatePart(New Uri("/word/document.xml", UriKind.Relative), "application/xml")
@@ -19,7 +19,8 @@ Public Class frmMainTests
                 Writer.Write(DocumentXml)
             End Using
             TestPackage.CreateRelationship(Document.Uri, TargetMode.Internal, OfficeDocument)
-            TestPackage.CreatePart(New Uri("/word/media/image1.png", UriKind.Relative), "image/png")
+            Dim Image As PackagePart = TestPackage.CreatePart(New Uri("/word/media/image1.png", UriKind.Relative), "image/png")
+            Image.CreateRelationship(New Uri("../document.xml", UriKind.Relative), TargetMode.Internal, "urn:cycle")
             Document.CreateRelationship(New Uri("media/image1.png", UriKind.Relative), TargetMode.Internal, "urn:image")
             Document.CreateRelationship(New Uri("http://example.com/", UriKind.Absolute), TargetMode.External, Hyperlink)
             TestPackage.CreatePart(New Uri("/docProps/core.xml", UriKind.Relative), "application/xml")
@@ -64,6 +65,7 @@ Public Class frmMainTests
         Assert.Equal("/word/media/image1.png", ImageInfo.NodePath)
         Assert.Equal("/word/document.xml", ImageInfo.Parent)
         Assert.Equal("image/png", ImageInfo.ContentType)
+        Assert.Empty(Image.Nodes.Cast(Of TreeNode).Single().Nodes)
 
         Dim Link As TreeNode = Root.Nodes(0).Nodes(1)
         Dim LinkInfo As frmMain.NodeInfo = Link.Tag
