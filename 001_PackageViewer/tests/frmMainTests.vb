@@ -30,11 +30,11 @@ Public Class frmMainTests
 
     ' File > Open Package shows a modal dialog; a timer that ticks inside its loop presses its
     ' Open or Cancel button.
-    Private Function OpenPackage(Optional ByVal Accept As Boolean = True) As frmMain
+    Private Function OpenPackage() As frmMain
         Dim Form As New frmMain
         Form.Show()
         Form.OpenFileDialog.FileName = PackagePath
-        PressDialogButton(Form, Accept)
+        PressDialogButton(Form, True)
         Return Form
     End Function
 
